@@ -20,7 +20,8 @@ Module ModuleCommon
     End Sub
 
     ''' <summary>
-    ''' Text with every item of Targets, split at Separator, removed.
+    ''' Text with every item of Targets, split at Separator, removed. String.Replace keeps "" as "";
+    ''' VB's Replace would give Nothing, and under Mono that raises TextChanged again without end.
     ''' </summary>
     Public Function Banishies(ByVal Text As String, ByVal Targets As String, ByVal Separator As String) As String
         For Each Target As String In Split(Targets, Separator)
