@@ -52,8 +52,7 @@ Public Class FormMain
     End Sub
 
     Private Sub TextID_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextID.GotFocus
-        Dim T As TextBox = sender
-        With T
+        With TextID
             .SelectionStart = 0
             .SelectionLength = Len(.Text)
             If .Text = "ユーザーネーム" Then
@@ -66,8 +65,7 @@ Public Class FormMain
     End Sub
 
     Private Sub TextPW_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextPW.GotFocus
-        Dim T As TextBox = sender
-        With T
+        With TextPW
             .SelectionStart = 0
             .SelectionLength = Len(.Text)
             If .Text = "パスワード" Then
@@ -79,8 +77,7 @@ Public Class FormMain
     End Sub
 
     Private Sub TextP2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextP2.GotFocus
-        Dim T As TextBox = sender
-        With T
+        With TextP2
             .SelectionStart = 0
             .SelectionLength = Len(.Text)
             If .Text = "取引パスワード" Then
@@ -92,8 +89,7 @@ Public Class FormMain
     End Sub
 
     Private Sub TextPath_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextPath.GotFocus
-        Dim T As TextBox = sender
-        With T
+        With TextPath
             .SelectionStart = 0
             .SelectionLength = Len(.Text)
             If .Text = "HYPER SBIの実行ファイルをフルパスで設定して下さい" Then
