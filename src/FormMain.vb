@@ -42,8 +42,8 @@ Public Class FormMain
         If ButtonStop.Checked Then Exit Sub
         ' Math.Max keeps the value at zero or above, because a ProgressBar throws when Value goes
         ' below Minimum.
-        PBar.Value = Math.Max(0, PBar.Value - TimerFin.Interval)
-        If PBar.Value <= 0 Then
+        PBar.Value = Math.Max(PBar.Minimum, PBar.Value - TimerFin.Interval)
+        If PBar.Value <= PBar.Minimum Then
             ' End stops the process without raising FormClosed, so the settings are saved here
             ' first.
             Call Save_INI()
