@@ -14,11 +14,9 @@ Public Class FormMain
         Me.Text = "HSBIランチャ Ver." & Application_GetVersion() & " For SBI証券 HYPER-SBI"
 
         Call WebBrowser_InitDefault(WebMain, True)
-        With ButtonLaunch
-            ' Launch stays disabled until Stop is pressed, and only the countdown can start the
-            ' program before that.
-            .Enabled = False
-        End With
+        ' Launch stays disabled until Stop is pressed, and only the countdown can start the
+        ' program before that.
+        ButtonLaunch.Enabled = False
     End Sub
     Private Sub ButtonLaunch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonLaunch.Click
         FlagForce = True
@@ -115,15 +113,9 @@ Public Class FormMain
         End If
         If ButtonStop.Checked Then
             PBar.Value = PBar.Maximum
-            With TimerFin
-                .Stop()
-            End With
-            With ButtonLaunch
-                .Enabled = True
-            End With
-            With TimerStart
-                .Enabled = False
-            End With
+            TimerFin.Stop()
+            ButtonLaunch.Enabled = True
+            TimerStart.Enabled = False
         End If
     End Sub
 
