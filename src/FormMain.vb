@@ -9,7 +9,7 @@ Public Class FormMain
 
     Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call Initialize_All()
-        WebMain.Navigate("http://hsbi-launcher.example/NsVersion/HSBI/Version_" & Get_ReedNum(My.Application.Info.Version.Major, "0", 2) & My.Application.Info.Version.Minor & My.Application.Info.Version.Revision & ".htm")
+        WebMain.Navigate("http://hsbi-launcher.example/NsVersion/HSBI/Version_" & Get_PaddedNum(My.Application.Info.Version.Major, "0", 2) & My.Application.Info.Version.Minor & My.Application.Info.Version.Revision & ".htm")
         Call Load_INI()
         Me.Text = "HSBIランチャ Ver." & Application_GetVersion() & " For SBI証券 HYPER-SBI"
 

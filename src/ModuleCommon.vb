@@ -2,7 +2,7 @@ Module ModuleCommon
     ''' <summary>
     ''' Value's text, padded on the left with Fill up to Length characters. A longer value stays whole.
     ''' </summary>
-    Public Function Get_ReedNum(ByVal Value As Object, ByVal Fill As String, ByVal Length As Integer) As String
+    Public Function Get_PaddedNum(ByVal Value As Object, ByVal Fill As String, ByVal Length As Integer) As String
         Return CStr(Value).PadLeft(Length, CChar(Fill))
     End Function
 
