@@ -99,7 +99,7 @@ Public Class FormMain
 
     Private Sub Text_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextID.TextChanged, TextPW.TextChanged, TextPath.TextChanged, TextP2.TextChanged
         With CType(sender, TextBox)
-            .Text = Banishies(.Text, vbCr & "," & vbLf, ",")
+            .Text = String_RemoveAll(.Text, vbCr & "," & vbLf, ",")
         End With
     End Sub
 

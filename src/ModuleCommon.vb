@@ -23,7 +23,7 @@ Module ModuleCommon
     ''' Text with every item of Targets, split at Separator, removed. String.Replace keeps "" as "";
     ''' VB's Replace would give Nothing, and under Mono that raises TextChanged again without end.
     ''' </summary>
-    Public Function Banishies(ByVal Text As String, ByVal Targets As String, ByVal Separator As String) As String
+    Public Function String_RemoveAll(ByVal Text As String, ByVal Targets As String, ByVal Separator As String) As String
         For Each Target As String In Split(Targets, Separator)
             Text = Text.Replace(Target, "")
         Next
