@@ -3,6 +3,8 @@ Partial Class FormMain
     Private TimerCount As Integer
     ''' <summary>Set by the Launch button: the launch was asked for by hand.</summary>
     Private FlagForce As Boolean
+    ''' <summary>HsBiLnet.ini beside the program.</summary>
+    Private ReadOnly IniFile As String = IO.Path.Combine(Application.StartupPath, "HsBiLnet.ini")
 
     Private Sub Initialize_All()
         TimerCount = 3000
@@ -13,9 +15,8 @@ Partial Class FormMain
     ''' the designer's text.
     ''' </summary>
     Private Sub Load_INI()
-        Dim File As String = IO.Path.Combine(Application.StartupPath, "HsBiLnet.ini")
-        If Not IO.File.Exists(File) Then Exit Sub
-        For Each Line As String In IO.File.ReadAllLines(File, System.Text.Encoding.UTF8)
+        If Not IO.File.Exists(IniFile) Then Exit Sub
+        For Each Line As String In IO.File.ReadAllLines(IniFile, System.Text.Encoding.UTF8)
             Dim Item() As String = Split(Line, "=", 2)
             If Item.Length < 2 Then Continue For
             Select Case Item(0)
@@ -29,7 +30,7 @@ Partial Class FormMain
     End Sub
 
     Private Sub Save_INI()
-        IO.File.WriteAllLines(IO.Path.Combine(Application.StartupPath, "HsBiLnet.ini"), New String() {
+        IO.File.WriteAllLines(IniFile, New String() {
             "ID=" & TextID.Text, "PW=" & TextPW.Text, "P2=" & TextP2.Text,
             "Path=" & TextPath.Text, "Chart=" & ButtonChart.Checked}, System.Text.Encoding.UTF8)
     End Sub
